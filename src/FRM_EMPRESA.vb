@@ -34,7 +34,7 @@ Public Class FRM_EMPRESA
                 Me.TXT_NOMBRE.Text = STR_FORMATO(dr("NOMBRE").ToString.Trim, 6, 2)
                 Me.TXT_DNI.Text = STR_FORMATO(dr("NIF").ToString.Trim, 6, 2)
                 Me.CMB_EMPLEADOS.Text = STR_FORMATO(dr("EMPLEADOS").ToString.Trim, 7, 2)
-                Me.CMB_ACTIVIDAD.SelectedValue = STR_FILTRO(dr("ACTIVIDAD").ToString.Trim)
+                Me.CMB_ACTIVIDAD.SelectedValue = CInt(STR_FILTRO(dr("ACTIVIDAD").ToString.Trim))
                 Me.TXT_GERENTE.Text = STR_FORMATO(dr("GERENTE").ToString.Trim, 6, 2)
                 Me.TXT_DOMICILIO.Text = STR_FORMATO(dr("DIRECCION").ToString.Trim, 6, 2)
                 ' Province, postal code and town are all rebuilt from the stored town ID alone.
@@ -78,7 +78,7 @@ Public Class FRM_EMPRESA
     Private Sub CMB_POBLACION_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMB_POBLACION.SelectionChangeCommitted
         If Me.CMB_POBLACION.SelectedValue Is Nothing Then Exit Sub
         ' Picking a town sets the province and postal code to match it, so the three fields agree.
-        Me.CMB_PROVINCIA.SelectedValue = LNG_SCALAR("SELECT ID_PROVINCIA FROM TBL_AUX_POBLACIONES WHERE ID = " & Me.CMB_POBLACION.SelectedValue, "")
+        Me.CMB_PROVINCIA.SelectedValue = CInt(LNG_SCALAR("SELECT ID_PROVINCIA FROM TBL_AUX_POBLACIONES WHERE ID = " & Me.CMB_POBLACION.SelectedValue, ""))
         Me.TXT_CODIGO_POSTAL.Text = STR_SCALAR("SELECT CODIGO_POSTAL FROM TBL_AUX_POBLACIONES WHERE ID = " & Me.CMB_POBLACION.SelectedValue, "")
     End Sub
     ''' <summary>
@@ -88,12 +88,12 @@ Public Class FRM_EMPRESA
         ' The order matters: the postal code is read first because the town list below is filtered
         ' by it.
         Me.TXT_CODIGO_POSTAL.Text = STR_SCALAR("SELECT CODIGO_POSTAL FROM TBL_AUX_POBLACIONES WHERE ID = " & LID_POBLACION, "")
-        Me.CMB_PROVINCIA.SelectedValue = LNG_SCALAR("SELECT ID_PROVINCIA FROM TBL_AUX_POBLACIONES WHERE ID = " & LID_POBLACION, "")
+        Me.CMB_PROVINCIA.SelectedValue = CInt(LNG_SCALAR("SELECT ID_PROVINCIA FROM TBL_AUX_POBLACIONES WHERE ID = " & LID_POBLACION, ""))
         SQL_FORM = "SELECT ID, POBLACION & ' - ' & CODIGO_POSTAL AS POBLACION FROM TBL_AUX_POBLACIONES WHERE CODIGO_POSTAL = " & SQL_FORMATO(Me.TXT_CODIGO_POSTAL.Text, 6)
         Call LLENAR_COMBO(Me.CMB_POBLACION, SQL_FORM, "POBLACION", "ID")
         ' The town is selected only after the list is refilled, since refilling replaces the items
         ' and the old selection.
-        Me.CMB_POBLACION.SelectedValue = LID_POBLACION
+        Me.CMB_POBLACION.SelectedValue = CInt(LID_POBLACION)
     End Sub
     '_____________________________________________________________
     'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_DNI
@@ -209,6 +209,7 @@ Public Class FRM_EMPRESA
             ' The e-mail goes out on its own thread so the main program starts without waiting for
             ' it.
             ENVIO_EMAIL.Start()
+            Me.Dispose()
             FRM_MAIN.INICIAR_PROGRAMA()
         Else
             MsgBox("ERROR ACTUALIZANDO", MsgBoxStyle.Exclamation)

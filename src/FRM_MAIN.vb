@@ -1,0 +1,44 @@
+Public Class FRM_MAIN
+
+    Private Sub FRM_MAIN_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Call ASIGNAR_COLOR_FORM(Me)
+        INICIAR_PROGRAMA()
+    End Sub
+
+    ''' <summary>
+    ''' Connects to the stored database and opens what the program still needs: FRM_DBASE while no
+    ''' working database is set, FRM_EMPRESA while no company is active, and then the work screens.
+    ''' FRM_DBASE and FRM_EMPRESA call it again once they have saved.
+    ''' </summary>
+    Public Sub INICIAR_PROGRAMA()
+        STR_DBASE = GetSetting("ERP_STARTER", "GENERAL", "DBASE", "")
+        RUTA_REPORTS = GetSetting("ERP_STARTER", "GENERAL", "REPORTS", "")
+        STR_CADENA_CONEXION = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & STR_DBASE & ";User ID=Admin;Password="
+
+        ' The next screen opens once the dialog that called has closed: on Mono a dialog opened from
+        ' the click of a dialog already disposed does not wait.
+        Me.BeginInvoke(New MethodInvoker(AddressOf ABRIR_PANTALLA))
+    End Sub
+
+    Private Sub ABRIR_PANTALLA()
+        ' A working database has the default VAT type, as FRM_DBASE checks.
+        If LNG_SCALAR("SELECT ID FROM TBL_AUX_TIPO_IVA WHERE DEFECTO = -1", "") = 0 Then
+            FRM_DBASE.ShowDialog(Me)
+        ElseIf LNG_SCALAR("SELECT ID FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "") = 0 Then
+            FRM_EMPRESA.ShowDialog(Me)
+        End If
+    End Sub
+
+    Private Sub MNU_DBASE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_DBASE.Click
+        FRM_DBASE.ShowDialog(Me)
+    End Sub
+
+    Private Sub MNU_EMPRESA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_EMPRESA.Click
+        FRM_EMPRESA.ShowDialog(Me)
+    End Sub
+
+    Private Sub MNU_SALIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_SALIR.Click
+        SALIR_APLICACION()
+    End Sub
+
+End Class
