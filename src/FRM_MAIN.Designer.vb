@@ -20,13 +20,17 @@ Partial Class FRM_MAIN
         Me.MNU_PRINCIPAL = New System.Windows.Forms.MenuStrip()
         Me.MNU_DBASE = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_EMPRESA = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MNU_CLIENTES = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_SALIR = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CMD_NUEVO = New System.Windows.Forms.Button()
+        Me.GRID_LISTADO = New System.Windows.Forms.DataGridView()
         Me.MNU_PRINCIPAL.SuspendLayout()
+        CType(Me.GRID_LISTADO, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'MNU_PRINCIPAL
         '
-        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_SALIR})
+        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_CLIENTES, Me.MNU_SALIR})
         Me.MNU_PRINCIPAL.Location = New System.Drawing.Point(0, 0)
         Me.MNU_PRINCIPAL.Name = "MNU_PRINCIPAL"
         Me.MNU_PRINCIPAL.Size = New System.Drawing.Size(800, 24)
@@ -42,10 +46,43 @@ Partial Class FRM_MAIN
         Me.MNU_EMPRESA.Name = "MNU_EMPRESA"
         Me.MNU_EMPRESA.Text = "Empresa"
         '
+        'MNU_CLIENTES
+        '
+        Me.MNU_CLIENTES.Name = "MNU_CLIENTES"
+        Me.MNU_CLIENTES.Text = "Clientes"
+        '
         'MNU_SALIR
         '
         Me.MNU_SALIR.Name = "MNU_SALIR"
         Me.MNU_SALIR.Text = "Salir"
+        '
+        'CMD_NUEVO
+        '
+        Me.CMD_NUEVO.Enabled = False
+        Me.CMD_NUEVO.Location = New System.Drawing.Point(12, 32)
+        Me.CMD_NUEVO.Name = "CMD_NUEVO"
+        Me.CMD_NUEVO.Size = New System.Drawing.Size(100, 28)
+        Me.CMD_NUEVO.TabIndex = 1
+        Me.CMD_NUEVO.Text = "Nuevo"
+        Me.CMD_NUEVO.UseVisualStyleBackColor = True
+        '
+        'GRID_LISTADO
+        '
+        Me.GRID_LISTADO.AllowUserToAddRows = False
+        Me.GRID_LISTADO.AllowUserToDeleteRows = False
+        Me.GRID_LISTADO.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GRID_LISTADO.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.GRID_LISTADO.BackgroundColor = System.Drawing.Color.White
+        Me.GRID_LISTADO.Location = New System.Drawing.Point(12, 66)
+        Me.GRID_LISTADO.MultiSelect = False
+        Me.GRID_LISTADO.Name = "GRID_LISTADO"
+        Me.GRID_LISTADO.ReadOnly = True
+        Me.GRID_LISTADO.RowHeadersVisible = False
+        Me.GRID_LISTADO.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.GRID_LISTADO.Size = New System.Drawing.Size(776, 422)
+        Me.GRID_LISTADO.TabIndex = 2
         '
         'FRM_MAIN
         '
@@ -53,6 +90,8 @@ Partial Class FRM_MAIN
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.PowderBlue
         Me.ClientSize = New System.Drawing.Size(800, 500)
+        Me.Controls.Add(Me.GRID_LISTADO)
+        Me.Controls.Add(Me.CMD_NUEVO)
         Me.Controls.Add(Me.MNU_PRINCIPAL)
         Me.MainMenuStrip = Me.MNU_PRINCIPAL
         Me.Name = "FRM_MAIN"
@@ -60,6 +99,7 @@ Partial Class FRM_MAIN
         Me.Text = "ERP STARTER"
         Me.MNU_PRINCIPAL.ResumeLayout(False)
         Me.MNU_PRINCIPAL.PerformLayout()
+        CType(Me.GRID_LISTADO, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -67,5 +107,8 @@ Partial Class FRM_MAIN
     Friend WithEvents MNU_PRINCIPAL As System.Windows.Forms.MenuStrip
     Friend WithEvents MNU_DBASE As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_EMPRESA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MNU_CLIENTES As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_SALIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMD_NUEVO As System.Windows.Forms.Button
+    Friend WithEvents GRID_LISTADO As System.Windows.Forms.DataGridView
 End Class

@@ -37,6 +37,45 @@ Public Class FRM_MAIN
         FRM_EMPRESA.ShowDialog(Me)
     End Sub
 
+    ''' <summary>
+    ''' The list that GRID_LISTADO shows, whose records Nuevo and a double-click open.
+    ''' </summary>
+    Private STR_LISTADO As String = ""
+
+    Private Sub MNU_CLIENTES_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_CLIENTES.Click
+        STR_LISTADO = "CLIENTES"
+        CARGAR_LISTADO()
+    End Sub
+
+    Private Sub CARGAR_LISTADO()
+        Select Case STR_LISTADO
+            Case "CLIENTES"
+                LLENAR_GRID(GRID_LISTADO, "SELECT ID, CODIGO, NOMBRE, APELLIDOS, DNI, TELEFONO, MOVIL, EMAIL FROM TBL_CLIENTES WHERE ELIMINADO = 0 ORDER BY CODIGO", True)
+        End Select
+        CMD_NUEVO.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Opens a record of the list shown (1 to load it, 2 for a new one) and reloads the list when the
+    ''' dialog closes.
+    ''' </summary>
+    Private Sub ABRIR_FICHA(ByVal sACCION As Integer, ByVal LID As Long)
+        Select Case STR_LISTADO
+            Case "CLIENTES"
+                FRM_CLIENTES_DETALLE.Ficha(sACCION, LID)
+        End Select
+        CARGAR_LISTADO()
+    End Sub
+
+    Private Sub CMD_NUEVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_NUEVO.Click
+        ABRIR_FICHA(2, 0)
+    End Sub
+
+    Private Sub GRID_LISTADO_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRID_LISTADO.DoubleClick
+        If GRID_LISTADO.CurrentRow Is Nothing Then Exit Sub
+        ABRIR_FICHA(1, GRID_LISTADO.CurrentRow.Cells.Item("ID").Value)
+    End Sub
+
     Private Sub MNU_SALIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_SALIR.Click
         SALIR_APLICACION()
     End Sub

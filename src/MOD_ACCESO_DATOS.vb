@@ -19,14 +19,17 @@ Module MOD_ACCESO_DATOS
     End Function
 
     ''' <summary>
-    ''' Runs an INSERT, UPDATE or DELETE. Returns False when it fails, and the caller shows the
-    ''' message.
+    ''' Runs an INSERT, UPDATE or DELETE, with VALORES for its "?" marks in order. Returns False when
+    ''' it fails, and the caller shows the message.
     ''' </summary>
-    Public Function SQL_QUERY(ByVal STR_SQL As String) As Boolean
+    Public Function SQL_QUERY(ByVal STR_SQL As String, ByVal ParamArray VALORES() As Object) As Boolean
         Dim CN_DATOS As OleDbConnection = CONEXION("")
         Try
             CN_DATOS.Open()
             Dim CMD_COMANDO As New OleDbCommand(STR_SQL, CN_DATOS)
+            For Each VALOR As Object In VALORES
+                CMD_COMANDO.Parameters.AddWithValue("?", VALOR)
+            Next
             CMD_COMANDO.ExecuteNonQuery()
             Return True
         Catch ex As Exception
@@ -126,8 +129,15 @@ Module MOD_ACCESO_DATOS
     ''' BLN_OCULTAR_ID that column is not shown.
     ''' </summary>
     Public Sub LLENAR_GRID(ByVal GRID As DataGridView, ByVal STR_SQL As String, ByVal BLN_OCULTAR_ID As Boolean)
+        ' The columns are made anew each time the grid is bound, as when its screen shows.
+        RemoveHandler GRID.DataBindingComplete, AddressOf OCULTAR_ID
+        If BLN_OCULTAR_ID Then AddHandler GRID.DataBindingComplete, AddressOf OCULTAR_ID
         GRID.DataSource = LEER_TABLA(STR_SQL)
-        If GRID.Columns.Contains("ID") Then GRID.Columns("ID").Visible = Not BLN_OCULTAR_ID
+    End Sub
+
+    Private Sub OCULTAR_ID(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs)
+        Dim GRID As DataGridView = CType(sender, DataGridView)
+        If GRID.Columns.Contains("ID") Then GRID.Columns("ID").Visible = False
     End Sub
 
 End Module

@@ -37,6 +37,23 @@ Friend Module AYUDA
     End Sub
 
     ''' <summary>
+    ''' Starts the program on the test database, as a second start does: straight to the main window.
+    ''' </summary>
+    Public Sub ARRANCAR(ByVal P As PANTALLAS, ByVal STR_BASE As String)
+        SaveSetting("ERP_STARTER", "GENERAL", "DBASE", STR_BASE)
+        My.Forms.FRM_MAIN.Show()
+        P.ESPERAR()
+    End Sub
+
+    ''' <summary>
+    ''' Double-clicks a row of a screen's grid.
+    ''' </summary>
+    Public Sub DOBLE_CLIC(ByVal FORMULARIO As Form, ByVal GRID As DataGridView, ByVal INT_FILA As Integer)
+        GRID.CurrentCell = GRID.Rows(INT_FILA).Cells.Cast(Of DataGridViewCell).First(Function(C) C.Visible)
+        EVENTO(FORMULARIO, GRID.Name & "_DoubleClick")
+    End Sub
+
+    ''' <summary>
     ''' Runs a private event handler of a screen, as its control raises it.
     ''' </summary>
     Public Sub EVENTO(ByVal FORMULARIO As Form, ByVal STR_METODO As String, Optional ByVal ARGS As EventArgs = Nothing)
