@@ -18,6 +18,7 @@ Partial Class FRM_MAIN
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.MNU_PRINCIPAL = New System.Windows.Forms.MenuStrip()
+        Me.MNU_TPV = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_DBASE = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_EMPRESA = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_CLIENTES = New System.Windows.Forms.ToolStripMenuItem()
@@ -30,11 +31,16 @@ Partial Class FRM_MAIN
         '
         'MNU_PRINCIPAL
         '
-        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_CLIENTES, Me.MNU_SALIR})
+        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_TPV, Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_CLIENTES, Me.MNU_SALIR})
         Me.MNU_PRINCIPAL.Location = New System.Drawing.Point(0, 0)
         Me.MNU_PRINCIPAL.Name = "MNU_PRINCIPAL"
         Me.MNU_PRINCIPAL.Size = New System.Drawing.Size(800, 24)
         Me.MNU_PRINCIPAL.TabIndex = 0
+        '
+        'MNU_TPV
+        '
+        Me.MNU_TPV.Name = "MNU_TPV"
+        Me.MNU_TPV.Text = "TPV"
         '
         'MNU_DBASE
         '
@@ -105,6 +111,7 @@ Partial Class FRM_MAIN
 
     End Sub
     Friend WithEvents MNU_PRINCIPAL As System.Windows.Forms.MenuStrip
+    Friend WithEvents MNU_TPV As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_DBASE As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_EMPRESA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_CLIENTES As System.Windows.Forms.ToolStripMenuItem

@@ -26,7 +26,14 @@ Public Class FRM_MAIN
             FRM_DBASE.ShowDialog(Me)
         ElseIf LNG_SCALAR("SELECT ID FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "") = 0 Then
             FRM_EMPRESA.ShowDialog(Me)
+        Else
+            FRM_PRINCIPAL.Show()
         End If
+    End Sub
+
+    Private Sub MNU_TPV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_TPV.Click
+        FRM_PRINCIPAL.Show()
+        FRM_PRINCIPAL.Activate()
     End Sub
 
     Private Sub MNU_DBASE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_DBASE.Click

@@ -26,7 +26,9 @@ Public Class FRM_PRINCIPAL
         CARGAR_FAMILIAS()
         CARGAR_BOTONES_ACCESO()
 
-        ' Only the TPV tab is shown. The messages page is dropped from the tab control.
+        ' Only the TPV tab is shown. The messages page is dropped from the tab control, once the TPV
+        ' tab is selected: on Mono the tab selected next to a removed one stays hidden.
+        TabControl1.SelectedTab = TabPage2
         TabControl1.TabPages.Remove(TP_MENSAJES)
 
     End Sub
@@ -285,7 +287,7 @@ Public Class FRM_PRINCIPAL
                 ' Without one, the name is drawn on a generic image.
                 If File.Exists(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg") Then
 
-                    objnewbutton.BackgroundImage = Image.FromFile(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg")
+                    objnewbutton.BackgroundImage = Image.FromStream(File.OpenRead(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg"))
 
                 Else
 
@@ -431,7 +433,7 @@ Public Class FRM_PRINCIPAL
 
         LLENAR_COMBO(CMB_CLIENTE, "SELECT * FROM CS_CLIENTES WHERE ELIMINADO = 0 ORDER BY NOM", "NOM", "ID")
 
-        CMB_CLIENTE.SelectedValue = LNG_ID_CLIENTE
+        CMB_CLIENTE.SelectedValue = CInt(LNG_ID_CLIENTE)
 
         ' If no client was created, that ID is not in the list and the selection falls back to
         ' client 1.
@@ -596,6 +598,22 @@ Public Class FRM_PRINCIPAL
         Dim STR_REFERENCIA As String
         Dim LNG_IVA As Long
         Dim LNG_ID As Long
+
+        ' On Mono a line started in the grid's empty last row only becomes a line once this edit is
+        ' over, and reads empty until then; nor does starting it add a row. So it is handled
+        ' afterwards, on its own cell: filled from its reference, given the new line's defaults, and
+        ' the totals recomputed.
+        If GRID_LINEAS.Rows(e.RowIndex).IsNewRow Then
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Dim CELDA As DataGridViewCell = GRID_LINEAS.CurrentCell
+                                              GRID_LINEAS.CurrentCell = GRID_LINEAS.Item(e.ColumnIndex, e.RowIndex)
+                                              GRID_LINEAS_CellEndEdit(GRID_LINEAS, e)
+                                              GRID_LINEAS_RowsAdded(GRID_LINEAS, Nothing)
+                                              CALCULAR_TOTALES()
+                                              GRID_LINEAS.CurrentCell = CELDA
+                                          End Sub))
+            Exit Sub
+        End If
 
         ' The branches below go by the current cell's column rather than by e, because
         ' RowValidated also calls this handler.
@@ -942,7 +960,8 @@ Public Class FRM_PRINCIPAL
 
         End If
 
-        If GRID_LINEAS.RowCount = 0 Then
+        ' The grid's last row is the empty one for a new line, as the save loops skip it.
+        If GRID_LINEAS.RowCount - 1 = 0 Then
 
             MsgBox("DEBE INTRODUCIR LINEAS EN LA FACTURA PARA PODER GUARDARLA... ", MsgBoxStyle.Exclamation, "ERROR: FALTAN DATOS")
 

@@ -86,14 +86,18 @@ Module MOD_ACCESO_DATOS
     End Function
 
     ''' <summary>
-    ''' Reads a query into a table, with the values as Jet gives them.
+    ''' Reads a query, with VALORES for its "?" marks, into a table with the values as Jet gives them.
     ''' </summary>
-    Private Function LEER_TABLA(ByVal STR_SQL As String) As DataTable
+    Private Function LEER_TABLA(ByVal STR_SQL As String, ByVal VALORES() As Object) As DataTable
         Dim TABLA As New DataTable
         Dim CN_DATOS As OleDbConnection = CONEXION("")
         Try
             CN_DATOS.Open()
-            Dim RS_DATOS As OleDbDataReader = New OleDbCommand(STR_SQL, CN_DATOS).ExecuteReader
+            Dim CMD_COMANDO As New OleDbCommand(STR_SQL, CN_DATOS)
+            For Each VALOR As Object In VALORES
+                CMD_COMANDO.Parameters.AddWithValue("?", VALOR)
+            Next
+            Dim RS_DATOS As OleDbDataReader = CMD_COMANDO.ExecuteReader
             For I As Integer = 0 To RS_DATOS.FieldCount - 1
                 TABLA.Columns.Add(RS_DATOS.GetName(I), GetType(Object))
             Next
@@ -121,18 +125,18 @@ Module MOD_ACCESO_DATOS
         CMB.DataSource = Nothing
         CMB.DisplayMember = STR_MOSTRAR
         CMB.ValueMember = STR_VALOR
-        CMB.DataSource = LEER_TABLA(STR_SQL)
+        CMB.DataSource = LEER_TABLA(STR_SQL, New Object() {})
     End Sub
 
     ''' <summary>
     ''' Fills a list from a query. Each row keeps its "ID" cell, which the double-clicks read; with
-    ''' BLN_OCULTAR_ID that column is not shown.
+    ''' BLN_OCULTAR_ID that column is not shown. VALORES fill the "?" marks of the query.
     ''' </summary>
-    Public Sub LLENAR_GRID(ByVal GRID As DataGridView, ByVal STR_SQL As String, ByVal BLN_OCULTAR_ID As Boolean)
+    Public Sub LLENAR_GRID(ByVal GRID As DataGridView, ByVal STR_SQL As String, ByVal BLN_OCULTAR_ID As Boolean, ByVal ParamArray VALORES() As Object)
         ' The columns are made anew each time the grid is bound, as when its screen shows.
         RemoveHandler GRID.DataBindingComplete, AddressOf OCULTAR_ID
         If BLN_OCULTAR_ID Then AddHandler GRID.DataBindingComplete, AddressOf OCULTAR_ID
-        GRID.DataSource = LEER_TABLA(STR_SQL)
+        GRID.DataSource = LEER_TABLA(STR_SQL, VALORES)
     End Sub
 
     Private Sub OCULTAR_ID(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs)

@@ -46,6 +46,15 @@ Friend Module AYUDA
     End Sub
 
     ''' <summary>
+    ''' Closes every screen that a test left open.
+    ''' </summary>
+    Public Sub CERRAR_PANTALLAS()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            F.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Double-clicks a row of a screen's grid.
     ''' </summary>
     Public Sub DOBLE_CLIC(ByVal FORMULARIO As Form, ByVal GRID As DataGridView, ByVal INT_FILA As Integer)

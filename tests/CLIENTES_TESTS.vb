@@ -11,7 +11,7 @@ Public Class CLIENTES_TESTS
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        My.Forms.FRM_MAIN.Dispose()
+        CERRAR_PANTALLAS()
     End Sub
 
     ''' <summary>

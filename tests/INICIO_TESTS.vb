@@ -9,7 +9,7 @@ Public Class INICIO_TESTS
     Private ReadOnly STR_BASE As String = NUEVA_BASE()
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        My.Forms.FRM_MAIN.Dispose()
+        CERRAR_PANTALLAS()
     End Sub
 
     <Fact>
@@ -91,7 +91,7 @@ Public Class INICIO_TESTS
     End Sub
 
     <Fact>
-    Public Sub UN_SEGUNDO_ARRANQUE_VA_DIRECTO_A_LA_VENTANA_PRINCIPAL()
+    Public Sub UN_SEGUNDO_ARRANQUE_VA_DIRECTO_AL_TPV()
         SaveSetting("ERP_STARTER", "GENERAL", "DBASE", STR_BASE)
         EMPRESA()
         Using P As New PANTALLAS
@@ -100,6 +100,7 @@ Public Class INICIO_TESTS
             Assert.Empty(P.MENSAJES)
         End Using
         Assert.True(My.Forms.FRM_MAIN.Visible)
+        Assert.True(My.Forms.FRM_PRINCIPAL.Visible)
         Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(F) TypeOf F Is FRM_DBASE OrElse TypeOf F Is FRM_EMPRESA)
     End Sub
 

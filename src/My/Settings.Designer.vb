@@ -65,6 +65,20 @@ Namespace My
             End Set
         End Property
 
+        ''' <summary>
+        ''' The folder (beside the program when not a full path) where the cash drawer stand-in leaves
+        ''' each opening, in a file named after the printer.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("CAJON")> _
+        Public Property CAJON_CARPETA() As String
+            Get
+                Return CType(Me("CAJON_CARPETA"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("CAJON_CARPETA") = value
+            End Set
+        End Property
+
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
