@@ -8,4 +8,8 @@ Partial Class FRM_ACERCADE
         InitializeComponent()
     End Sub
 
+    Private Sub CMD_SALIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_SALIR.Click
+        Me.Dispose()
+    End Sub
+
 End Class

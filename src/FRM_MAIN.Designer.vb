@@ -22,6 +22,9 @@ Partial Class FRM_MAIN
         Me.MNU_DBASE = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_EMPRESA = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_CLIENTES = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MNU_REFERENCIAS = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MNU_IMPAGADOS = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MNU_ACERCADE = New System.Windows.Forms.ToolStripMenuItem()
         Me.MNU_SALIR = New System.Windows.Forms.ToolStripMenuItem()
         Me.CMD_NUEVO = New System.Windows.Forms.Button()
         Me.GRID_LISTADO = New System.Windows.Forms.DataGridView()
@@ -31,7 +34,7 @@ Partial Class FRM_MAIN
         '
         'MNU_PRINCIPAL
         '
-        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_TPV, Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_CLIENTES, Me.MNU_SALIR})
+        Me.MNU_PRINCIPAL.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MNU_TPV, Me.MNU_DBASE, Me.MNU_EMPRESA, Me.MNU_CLIENTES, Me.MNU_REFERENCIAS, Me.MNU_IMPAGADOS, Me.MNU_ACERCADE, Me.MNU_SALIR})
         Me.MNU_PRINCIPAL.Location = New System.Drawing.Point(0, 0)
         Me.MNU_PRINCIPAL.Name = "MNU_PRINCIPAL"
         Me.MNU_PRINCIPAL.Size = New System.Drawing.Size(800, 24)
@@ -56,6 +59,21 @@ Partial Class FRM_MAIN
         '
         Me.MNU_CLIENTES.Name = "MNU_CLIENTES"
         Me.MNU_CLIENTES.Text = "Clientes"
+        '
+        'MNU_REFERENCIAS
+        '
+        Me.MNU_REFERENCIAS.Name = "MNU_REFERENCIAS"
+        Me.MNU_REFERENCIAS.Text = "Referencias"
+        '
+        'MNU_IMPAGADOS
+        '
+        Me.MNU_IMPAGADOS.Name = "MNU_IMPAGADOS"
+        Me.MNU_IMPAGADOS.Text = "Impagados"
+        '
+        'MNU_ACERCADE
+        '
+        Me.MNU_ACERCADE.Name = "MNU_ACERCADE"
+        Me.MNU_ACERCADE.Text = "Acerca de"
         '
         'MNU_SALIR
         '
@@ -115,6 +133,9 @@ Partial Class FRM_MAIN
     Friend WithEvents MNU_DBASE As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_EMPRESA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_CLIENTES As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MNU_REFERENCIAS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MNU_IMPAGADOS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MNU_ACERCADE As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MNU_SALIR As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CMD_NUEVO As System.Windows.Forms.Button
     Friend WithEvents GRID_LISTADO As System.Windows.Forms.DataGridView

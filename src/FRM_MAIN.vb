@@ -49,8 +49,8 @@ Public Class FRM_MAIN
     ''' </summary>
     Private STR_LISTADO As String = ""
 
-    Private Sub MNU_CLIENTES_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_CLIENTES.Click
-        STR_LISTADO = "CLIENTES"
+    Private Sub MNU_LISTADO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_CLIENTES.Click, MNU_REFERENCIAS.Click, MNU_IMPAGADOS.Click
+        STR_LISTADO = CType(sender, ToolStripMenuItem).Text.ToUpper
         CARGAR_LISTADO()
     End Sub
 
@@ -58,6 +58,10 @@ Public Class FRM_MAIN
         Select Case STR_LISTADO
             Case "CLIENTES"
                 LLENAR_GRID(GRID_LISTADO, "SELECT ID, CODIGO, NOMBRE, APELLIDOS, DNI, TELEFONO, MOVIL, EMAIL FROM TBL_CLIENTES WHERE ELIMINADO = 0 ORDER BY CODIGO", True)
+            Case "REFERENCIAS"
+                LLENAR_GRID(GRID_LISTADO, "SELECT ID, CODIGO, DESCRIPCION, MARCA, PVP, STOCK FROM TBL_REFERENCIAS WHERE ELIMINADO = 0 ORDER BY CODIGO", True)
+            Case "IMPAGADOS"
+                LLENAR_GRID(GRID_LISTADO, "SELECT D.ID, D.FECHA_IMPAGO, C.NOM, D.CONCEPTO, D.CANTIDAD, D.PAGADO FROM TBL_DEUDAS D LEFT JOIN CS_CLIENTES C ON D.ID_CLIENTE = C.ID WHERE D.ELIMINADO = 0 ORDER BY D.FECHA_IMPAGO", True)
         End Select
         CMD_NUEVO.Enabled = True
     End Sub
@@ -70,6 +74,10 @@ Public Class FRM_MAIN
         Select Case STR_LISTADO
             Case "CLIENTES"
                 FRM_CLIENTES_DETALLE.Ficha(sACCION, LID)
+            Case "REFERENCIAS"
+                FRM_REFERENCIAS_DETALLE.Ficha(sACCION, LID)
+            Case "IMPAGADOS"
+                FRM_IMPAGADOS_DETALLE.Ficha(sACCION, LID)
         End Select
         CARGAR_LISTADO()
     End Sub
@@ -81,6 +89,12 @@ Public Class FRM_MAIN
     Private Sub GRID_LISTADO_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRID_LISTADO.DoubleClick
         If GRID_LISTADO.CurrentRow Is Nothing Then Exit Sub
         ABRIR_FICHA(1, GRID_LISTADO.CurrentRow.Cells.Item("ID").Value)
+    End Sub
+
+    Private Sub MNU_ACERCADE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_ACERCADE.Click
+        ' FRM_ACERCADE has no Load of its own to take the screens' colour (and their way of closing).
+        ASIGNAR_COLOR_FORM(FRM_ACERCADE)
+        FRM_ACERCADE.ShowDialog(Me)
     End Sub
 
     Private Sub MNU_SALIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_SALIR.Click

@@ -70,7 +70,7 @@ Public Class FRM_REFERENCIAS_DETALLE
                 TXT_DESCRIPCION.Text = STR_FORMATO(DR.Item("DESCRIPCION").ToString.Trim, 6, 2)
                 TXT_DESCRIPCION_CORTA.Text = STR_FORMATO(DR.Item("DESCRIPCION_CORTA").ToString.Trim, 6, 2)
                 CHK_PRINCIPAL.Checked = DR.Item("PRINCIPAL").ToString.Trim
-                CMB_IVA.SelectedValue = DBL_FILTRO(DR.Item("IVA").ToString.Trim)
+                CMB_IVA.SelectedValue = CInt(DBL_FILTRO(DR.Item("IVA").ToString.Trim))
                 CMB_MARCA.Text = STR_FILTRO(DR.Item("MARCA").ToString.Trim)
                 TXT_PRECIO_COMPRA.Text = STR_FORMATO(DR.Item("PVC").ToString.Trim, 3, 2)
                 TXT_PRECIO_VENTA.Text = STR_FORMATO(DR.Item("PVP").ToString.Trim, 3, 2)
@@ -208,7 +208,7 @@ Public Class FRM_REFERENCIAS_DETALLE
         ' These defaults are written into the controls before the required-field checks, so they
         ' remain even when validation fails. The VAT default is the type whose DEFECTO is -1.
         If COMBO_FORMATO(CMB_IVA) = 0 Then
-            CMB_IVA.SelectedValue = LNG_SCALAR("SELECT ID FROM TBL_AUX_TIPO_IVA WHERE DEFECTO = -1", "")
+            CMB_IVA.SelectedValue = CInt(LNG_SCALAR("SELECT ID FROM TBL_AUX_TIPO_IVA WHERE DEFECTO = -1", ""))
         End If
         If CMB_MARCA.Text = "" Then
             CMB_MARCA.Text = "SERVICIOS"

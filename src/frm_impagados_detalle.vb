@@ -65,7 +65,7 @@ Public Class FRM_IMPAGADOS_DETALLE
                     DTP_FECHA.Text = STR_FORMATO(ddReader("FECHA_IMPAGO").ToString, 1, 2)
                 End If
                 '2. cliente
-                CMB_CLIENTE.SelectedValue = DBL_FILTRO(ddReader("ID_CLIENTE").ToString.Trim)
+                CMB_CLIENTE.SelectedValue = CInt(DBL_FILTRO(ddReader("ID_CLIENTE").ToString.Trim))
                 '3. concepto
                 TXT_CONCEPTO.Text = STR_FORMATO(ddReader("CONCEPTO").ToString, 6, 2)
                 '4. importe
