@@ -154,11 +154,32 @@ Public Class TPV_TESTS
         F.CMD_FACTURAR.PerformClick()
         ESCRIBIR(0, "Nombre", "")
         F.CMD_FACTURAR.PerformClick()
+        ESCRIBIR(0, "Nombre", "MUESTRA")
+        ESCRIBIR(0, "Precio", "1")
+        F.GRID_LINEAS.Item("empleado", 0).Value = ""
+        F.CMD_FACTURAR.PerformClick()
+
+        ' Prices below zero: a base of 0 with a sum (11 at 10% and -12,10 at 21%), then a total of 0
+        ' with a base (22 less 50% at 10% and -11 at 21%).
+        F.CMD_LIMPIAR.PerformClick()
+        BOTON("CREMA").PerformClick()
+        FAMILIA("PELUQUERIA")
+        BOTON("CORTE").PerformClick()
+        ESCRIBIR(0, "Precio", "11")
+        ESCRIBIR(1, "Precio", "-12,1")
+        F.CMD_FACTURAR.PerformClick()
+        ESCRIBIR(0, "Precio", "22")
+        ESCRIBIR(0, "dto", "50")
+        ESCRIBIR(1, "Precio", "-11")
+        F.CMD_FACTURAR.PerformClick()
         Assert.Equal({"EL CAMPO CLIENTE NO PUEDE ESTAR VACÍO ...",
                       "DEBE INTRODUCIR LINEAS EN LA FACTURA PARA PODER GUARDARLA...",
                       "LA SUMA DE LAS LINEAS NO PUEDE VALER 0...",
                       "SE HAN ENCONTRADO LINEAS CON EL PRECIO DE LA REFERENCIA A 0, DEBE CORREGIRLAS ANTES DE GUARDAR...",
-                      "SE HAN ENCONTRADO LINEAS CON LA DESCRIPCION DE LA REFERENCIA EN BLANCO, DEBE CORREGIRLAS ANTES DE GUARDAR..."}, P.MENSAJES)
+                      "SE HAN ENCONTRADO LINEAS CON LA DESCRIPCION DE LA REFERENCIA EN BLANCO, DEBE CORREGIRLAS ANTES DE GUARDAR...",
+                      "SE HAN ENCONTRADO LINEAS SIN EMPLEADO ASIGNADO, DEBE CORREGIRLAS ANTES DE GUARDAR...",
+                      "LA SUMA DE LA BASE IMPONIBLE DE LAS LINEAS NO PUEDE VALER 0...",
+                      "LA SUMA DEL TOTAL LAS LINEAS NO PUEDE VALER 0..."}, P.MENSAJES)
         Assert.Equal(0L, LNG_SCALAR("SELECT COUNT(*) FROM TBL_FACTURAS_CABECERAS", ""))
     End Sub
 
