@@ -29,6 +29,12 @@ Public Class FRM_MAIN
         Else
             FRM_PRINCIPAL.Show()
         End If
+        ' Salir on those dialogs ends the program. On Mono that closes this window but ends only the
+        ' dialog's message loop, so the program's own loop is ended here.
+        If Me.IsDisposed Then
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.ExitThread()
+        End If
     End Sub
 
     Private Sub MNU_TPV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_TPV.Click
