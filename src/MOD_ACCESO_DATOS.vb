@@ -19,6 +19,17 @@ Module MOD_ACCESO_DATOS
     End Function
 
     ''' <summary>
+    ''' A statement on an open connection, with VALORES for its "?" marks in order.
+    ''' </summary>
+    Private Function COMANDO(ByVal STR_SQL As String, ByVal CN_DATOS As OleDbConnection, ByVal VALORES() As Object) As OleDbCommand
+        Dim CMD_COMANDO As New OleDbCommand(STR_SQL, CN_DATOS)
+        For Each VALOR As Object In VALORES
+            CMD_COMANDO.Parameters.AddWithValue("?", VALOR)
+        Next
+        Return CMD_COMANDO
+    End Function
+
+    ''' <summary>
     ''' Runs an INSERT, UPDATE or DELETE, with VALORES for its "?" marks in order. Returns False when
     ''' it fails, and the caller shows the message.
     ''' </summary>
@@ -26,11 +37,7 @@ Module MOD_ACCESO_DATOS
         Dim CN_DATOS As OleDbConnection = CONEXION("")
         Try
             CN_DATOS.Open()
-            Dim CMD_COMANDO As New OleDbCommand(STR_SQL, CN_DATOS)
-            For Each VALOR As Object In VALORES
-                CMD_COMANDO.Parameters.AddWithValue("?", VALOR)
-            Next
-            CMD_COMANDO.ExecuteNonQuery()
+            COMANDO(STR_SQL, CN_DATOS, VALORES).ExecuteNonQuery()
             Return True
         Catch ex As Exception
             Return False
@@ -93,11 +100,7 @@ Module MOD_ACCESO_DATOS
         Dim CN_DATOS As OleDbConnection = CONEXION("")
         Try
             CN_DATOS.Open()
-            Dim CMD_COMANDO As New OleDbCommand(STR_SQL, CN_DATOS)
-            For Each VALOR As Object In VALORES
-                CMD_COMANDO.Parameters.AddWithValue("?", VALOR)
-            Next
-            Dim RS_DATOS As OleDbDataReader = CMD_COMANDO.ExecuteReader
+            Dim RS_DATOS As OleDbDataReader = COMANDO(STR_SQL, CN_DATOS, VALORES).ExecuteReader
             For I As Integer = 0 To RS_DATOS.FieldCount - 1
                 TABLA.Columns.Add(RS_DATOS.GetName(I), GetType(Object))
             Next
