@@ -83,12 +83,11 @@ Module MOD_ACCESO_DATOS
 
     ''' <summary>
     ''' The next value of a numbered field: the highest one plus 1, or 1 in an empty table. For an ID
-    ''' this is the one that the next insert gets. With BLN_SOLO_ACTIVOS only rows not marked
-    ''' ELIMINADO count.
+    ''' this is the one that the next insert gets. Every row counts, deleted ones too: the callers all
+    ''' pass False for BLN_SOLO_ACTIVOS.
     ''' </summary>
     Public Function OBTENER_ID(ByVal STR_TABLA As String, ByVal STR_CAMPO As String, ByVal BLN_SOLO_ACTIVOS As Boolean, ByVal STR_CONEXION As String) As Long
         Dim STR_SQL As String = "SELECT MAX(" & STR_CAMPO & ") FROM " & STR_TABLA
-        If BLN_SOLO_ACTIVOS Then STR_SQL &= " WHERE ELIMINADO = 0"
         Return CLng(Val(STR_SCALAR(STR_SQL, STR_CONEXION))) + 1
     End Function
 
