@@ -624,7 +624,7 @@ Public Class FRM_PRINCIPAL
             If STR_REFERENCIA Is Nothing Then Exit Sub
 
             ' An unknown code clears the cell and leaves the rest of the line untouched.
-            LNG_ID = CLng(LNG_SCALAR("SELECT ID FROM TBL_REFERENCIAS WHERE UCASE(CODIGO) = " & SQL_FORMATO(STR_REFERENCIA, 6), "").ToString.ToUpper)
+            LNG_ID = CLng(LNG_SCALAR("SELECT ID FROM TBL_REFERENCIAS WHERE UCASE(CODIGO) = " & SQL_FORMATO(STR_REFERENCIA.ToUpper, 6), ""))
 
             If LNG_ID = 0 Then
 
