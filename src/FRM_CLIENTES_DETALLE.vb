@@ -248,9 +248,9 @@ Public Class FRM_CLIENTES_DETALLE
             While data_reader.Read()
                 TXT_CODIGO.Text = STR_FORMATO(data_reader("CODIGO").ToString.Trim, 6, 2)
                 TXT_DNI.Text = STR_FORMATO(data_reader("DNI").ToString.Trim, 6, 2)
-                ' The text is converted to Boolean. A NULL gives an empty string, which does not
-                ' convert, so loading stops in the Catch with the error message.
-                CHK_ENVIAR.Checked = data_reader("ENVIAR").ToString.Trim
+                ' The text is converted to Boolean. A NULL, which would not convert and would stop
+                ' the load halfway, keeps the unchecked box set by LIMPIAR.
+                If data_reader("ENVIAR") IsNot DBNull.Value Then CHK_ENVIAR.Checked = data_reader("ENVIAR").ToString.Trim
                 TXT_NOMBRE.Text = STR_FORMATO(data_reader("NOMBRE").ToString.Trim, 6, 2)
                 TXT_APELLIDOS.Text = STR_FORMATO(data_reader("APELLIDOS").ToString.Trim, 6, 2)
                 CMB_SEXO.Text = STR_FILTRO(data_reader("SEXO").ToString.Trim)

@@ -69,7 +69,9 @@ Public Class FRM_REFERENCIAS_DETALLE
                 TXT_CODIGO.Text = STR_FORMATO(DR.Item("CODIGO").ToString.Trim, 6, 2)
                 TXT_DESCRIPCION.Text = STR_FORMATO(DR.Item("DESCRIPCION").ToString.Trim, 6, 2)
                 TXT_DESCRIPCION_CORTA.Text = STR_FORMATO(DR.Item("DESCRIPCION_CORTA").ToString.Trim, 6, 2)
-                CHK_PRINCIPAL.Checked = DR.Item("PRINCIPAL").ToString.Trim
+                ' A NULL, which would not convert and would stop the load halfway, keeps the box
+                ' as LIMPIAR set it.
+                If DR.Item("PRINCIPAL") IsNot DBNull.Value Then CHK_PRINCIPAL.Checked = DR.Item("PRINCIPAL").ToString.Trim
                 CMB_IVA.SelectedValue = CInt(DBL_FILTRO(DR.Item("IVA").ToString.Trim))
                 CMB_MARCA.Text = STR_FILTRO(DR.Item("MARCA").ToString.Trim)
                 TXT_PRECIO_COMPRA.Text = STR_FORMATO(DR.Item("PVC").ToString.Trim, 3, 2)
