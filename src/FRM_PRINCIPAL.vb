@@ -287,7 +287,8 @@ Public Class FRM_PRINCIPAL
                 ' Without one, the name is drawn on a generic image.
                 If File.Exists(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg") Then
 
-                    objnewbutton.BackgroundImage = Image.FromStream(File.OpenRead(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg"))
+                    ' Read into memory, so that no file stays open or locked while the picture shows.
+                    objnewbutton.BackgroundImage = Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath + "\BOTONES\" & RS_DATOS.Item("CODIGO").ToString + ".jpg")))
 
                 Else
 
@@ -488,6 +489,7 @@ Public Class FRM_PRINCIPAL
 
         RS_DATOS.Close()
         CMD_COMANDO.Dispose()
+        CN_DATOS.Dispose()
 
     End Sub
     Private Sub CARGAR_COMBOS()
@@ -718,6 +720,8 @@ Public Class FRM_PRINCIPAL
 
             Dim TXT_EDICION As TextBox = CType(e.Control, TextBox)
 
+            ' As with the combo below, the reused textbox gets the handler only once.
+            RemoveHandler TXT_EDICION.KeyPress, AddressOf VALIDAR_KEYPRESS
             AddHandler TXT_EDICION.KeyPress, AddressOf VALIDAR_KEYPRESS
 
         End If
@@ -1064,8 +1068,8 @@ Public Class FRM_PRINCIPAL
         Dim I As Integer
 
         ' LID_LOCAL is read before the header insert and is then used as ID_FACTURA for the totals
-        ' and lines. It is also used afterwards to open the saved ticket, so the header insert has
-        ' to receive this same ID.
+        ' and lines. It is also used afterwards to open the saved ticket, so the header insert stores
+        ' this same ID; one taken meanwhile by another station makes that insert fail.
         LID_LOCAL = OBTENER_ID("TBL_FACTURAS_CABECERAS", "ID", False, "")
         ' The ticket number is zero-padded to eight digits, so 42 becomes "00000042". Right keeps
         ' only the last eight digits if the number grows longer.
@@ -1074,8 +1078,9 @@ Public Class FRM_PRINCIPAL
         ' CABECERAS
         ' --------------------------------------------------------------------------------------------
 
-        STR_SQL = " INSERT INTO TBL_FACTURAS_CABECERAS (NUMERO, FECHA, HORA, CLIENTE, TIPO, FPAGO, ELIMINADO)"
+        STR_SQL = " INSERT INTO TBL_FACTURAS_CABECERAS (ID, NUMERO, FECHA, HORA, CLIENTE, TIPO, FPAGO, ELIMINADO)"
         STR_SQL &= " VALUES ("
+        STR_SQL &= LID_LOCAL & ","
         STR_SQL &= SQL_FORMATO(STR_NUMERO, 6) & ","
         STR_SQL &= SQL_FORMATO(Today.ToShortDateString, 1) & ","
         STR_SQL &= SQL_FORMATO(Now.ToShortTimeString, 5) & ","
@@ -1182,6 +1187,7 @@ Public Class FRM_PRINCIPAL
         Dim I As Integer
         Dim STR_NUMERO As String
 
+        ' As for tickets, the header insert stores this ID, which the totals and lines then use.
         LID_LOCAL = OBTENER_ID("TBL_PRESUPUESTOS_CABECERAS", "ID", False, "")
         ' Quotes take their number from a separate sequence and never change stock.
         STR_NUMERO = Microsoft.VisualBasic.Right("00000000" & OBTENER_ID("CS_REPORT_PRESUPUESTOS_RESUMEN", "NUMERO", False, "").ToString, 8)
@@ -1189,8 +1195,9 @@ Public Class FRM_PRINCIPAL
         ' CABECERAS
         ' --------------------------------------------------------------------------------------------
 
-        STR_SQL = " INSERT INTO TBL_PRESUPUESTOS_CABECERAS (NUMERO, FECHA, HORA, FECHA_VTO, CLIENTE, ELIMINADO)"
+        STR_SQL = " INSERT INTO TBL_PRESUPUESTOS_CABECERAS (ID, NUMERO, FECHA, HORA, FECHA_VTO, CLIENTE, ELIMINADO)"
         STR_SQL &= " VALUES ("
+        STR_SQL &= LID_LOCAL & ","
         STR_SQL &= SQL_FORMATO(STR_NUMERO, 6) & ","
         STR_SQL &= SQL_FORMATO(Today.ToShortDateString, 1) & ","
         STR_SQL &= SQL_FORMATO(Now.ToShortTimeString, 5) & ","
