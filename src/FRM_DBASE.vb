@@ -26,9 +26,8 @@ Public Class FRM_DBASE
 
     Private Sub CMD_BUSCAR_REPORT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_BUSCAR_REPORT.Click
 
-        DLG_INFORMES.ShowDialog()
-
-        ' An empty selection keeps the current text.
+        ' Cancel, or an empty selection, keeps the current text.
+        If DLG_INFORMES.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If DLG_INFORMES.SelectedPath = "" Then Exit Sub
 
         TXT_INFORMES.Text = DLG_INFORMES.SelectedPath

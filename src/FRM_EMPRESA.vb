@@ -115,7 +115,7 @@ Public Class FRM_EMPRESA
         ' Only keys in these ranges, backspace and Chr(41) are kept; any other key is replaced.
         If Not (e.KeyChar >= "0" And e.KeyChar <= "9") _
          And Not (e.KeyChar >= "A" And e.KeyChar <= "Z") _
-         And Not (e.KeyChar >= "`" And e.KeyChar <= "i") _
+         And Not (e.KeyChar >= "`" And e.KeyChar <= "o") _
          And Not (e.KeyChar >= "p" And e.KeyChar <= "z") _
          And Not e.KeyChar = Chr(8) _
          And Not e.KeyChar = Chr(41) Then
