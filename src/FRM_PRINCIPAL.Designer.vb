@@ -48,7 +48,7 @@ Partial Class FRM_PRINCIPAL
         Me.CMD_LIMPIAR = New System.Windows.Forms.Button()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.CMB_EMPLEADO = New System.Windows.Forms.ComboBox()
-        Me.CMB_CLIENTE_NUEVO = New System.Windows.Forms.Button()
+        Me.CMD_CLIENTE_NUEVO = New System.Windows.Forms.Button()
         Me.CMD_CLIENTE = New System.Windows.Forms.Button()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.CMB_CLIENTE = New System.Windows.Forms.ComboBox()
@@ -292,7 +292,7 @@ Partial Class FRM_PRINCIPAL
         Me.TabPage2.Controls.Add(Me.CMD_LIMPIAR)
         Me.TabPage2.Controls.Add(Me.Label6)
         Me.TabPage2.Controls.Add(Me.CMB_EMPLEADO)
-        Me.TabPage2.Controls.Add(Me.CMB_CLIENTE_NUEVO)
+        Me.TabPage2.Controls.Add(Me.CMD_CLIENTE_NUEVO)
         Me.TabPage2.Controls.Add(Me.CMD_CLIENTE)
         Me.TabPage2.Controls.Add(Me.Label14)
         Me.TabPage2.Controls.Add(Me.CMB_CLIENTE)
@@ -378,22 +378,22 @@ Partial Class FRM_PRINCIPAL
         Me.CMB_EMPLEADO.Size = New System.Drawing.Size(93, 24)
         Me.CMB_EMPLEADO.TabIndex = 4
         '
-        'CMB_CLIENTE_NUEVO
+        'CMD_CLIENTE_NUEVO
         '
-        Me.CMB_CLIENTE_NUEVO.BackgroundImage = CType(resources.GetObject("CMB_CLIENTE_NUEVO.BackgroundImage"), System.Drawing.Image)
-        Me.CMB_CLIENTE_NUEVO.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.CMB_CLIENTE_NUEVO.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.CMB_CLIENTE_NUEVO.FlatAppearance.BorderColor = System.Drawing.Color.SteelBlue
-        Me.CMB_CLIENTE_NUEVO.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.CMB_CLIENTE_NUEVO.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.CMB_CLIENTE_NUEVO.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CMB_CLIENTE_NUEVO.Location = New System.Drawing.Point(12, 57)
-        Me.CMB_CLIENTE_NUEVO.Name = "CMB_CLIENTE_NUEVO"
-        Me.CMB_CLIENTE_NUEVO.Size = New System.Drawing.Size(97, 27)
-        Me.CMB_CLIENTE_NUEVO.TabIndex = 1
-        Me.CMB_CLIENTE_NUEVO.TabStop = False
-        Me.CMB_CLIENTE_NUEVO.Text = "Cliente nuevo"
-        Me.CMB_CLIENTE_NUEVO.UseVisualStyleBackColor = True
+        Me.CMD_CLIENTE_NUEVO.BackgroundImage = CType(resources.GetObject("CMD_CLIENTE_NUEVO.BackgroundImage"), System.Drawing.Image)
+        Me.CMD_CLIENTE_NUEVO.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.CMD_CLIENTE_NUEVO.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CMD_CLIENTE_NUEVO.FlatAppearance.BorderColor = System.Drawing.Color.SteelBlue
+        Me.CMD_CLIENTE_NUEVO.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.CMD_CLIENTE_NUEVO.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.CMD_CLIENTE_NUEVO.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CMD_CLIENTE_NUEVO.Location = New System.Drawing.Point(12, 57)
+        Me.CMD_CLIENTE_NUEVO.Name = "CMD_CLIENTE_NUEVO"
+        Me.CMD_CLIENTE_NUEVO.Size = New System.Drawing.Size(97, 27)
+        Me.CMD_CLIENTE_NUEVO.TabIndex = 1
+        Me.CMD_CLIENTE_NUEVO.TabStop = False
+        Me.CMD_CLIENTE_NUEVO.Text = "Cliente nuevo"
+        Me.CMD_CLIENTE_NUEVO.UseVisualStyleBackColor = True
         '
         'CMD_CLIENTE
         '
@@ -1156,7 +1156,7 @@ Partial Class FRM_PRINCIPAL
     Friend WithEvents TXT_TOTAL As System.Windows.Forms.TextBox
     Friend WithEvents TXT_IVA As System.Windows.Forms.TextBox
     Friend WithEvents TXT_BASE_IMP As System.Windows.Forms.TextBox
-    Friend WithEvents CMB_CLIENTE_NUEVO As System.Windows.Forms.Button
+    Friend WithEvents CMD_CLIENTE_NUEVO As System.Windows.Forms.Button
     Friend WithEvents CMD_CLIENTE As System.Windows.Forms.Button
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents CMB_CLIENTE As System.Windows.Forms.ComboBox

@@ -422,7 +422,7 @@ Public Class FRM_PRINCIPAL
         CARGAR_BOTONES_ACCESO(LW_FAMILIAS.FocusedItem.Text)
 
     End Sub
-    Private Sub CMB_CLIENTE_NUEVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMB_CLIENTE_NUEVO.Click
+    Private Sub CMD_CLIENTE_NUEVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_CLIENTE_NUEVO.Click
 
         Dim LNG_ID_CLIENTE As Long
 

@@ -238,7 +238,7 @@ Public Class TPV_TESTS
                                           C.TXT_NOMBRE.Text = "CARMEN"
                                           C.CMD_GUARDAR.PerformClick()
                                       End Sub)
-        F.CMB_CLIENTE_NUEVO.PerformClick()
+        F.CMD_CLIENTE_NUEVO.PerformClick()
         Assert.Equal("CARMEN", F.CMB_CLIENTE.Text)
         F.CMD_CLIENTE.PerformClick()
         Assert.Equal("DE PASO", F.CMB_CLIENTE.Text)
