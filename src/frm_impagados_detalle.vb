@@ -9,7 +9,7 @@ Public Class FRM_IMPAGADOS_DETALLE
         Me.Dispose()
     End Sub
 
-    Private Sub FRM_GASTOS_DETALLE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRM_IMPAGADOS_DETALLE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ASIGNAR_COLOR_FORM(Me)
     End Sub
 
