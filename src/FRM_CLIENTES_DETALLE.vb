@@ -19,10 +19,9 @@ Public Class FRM_CLIENTES_DETALLE
         MOD_PANTALLAS.ASIGNAR_COLOR_FORM(Me)
 
         'PARAMETRIZAR TABS
-        Dim lng_select As Long = MOD_ACCESO_DATOS.LNG_SCALAR("SELECT ACTIVIDAD FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "")
         ' ACTIVIDAD 1 keeps only the Color tab, and 2 removes only the Color tab. Any other value
         ' keeps all five tabs.
-        Select Case lng_select
+        Select Case MOD_ACCESO_DATOS.LNG_SCALAR("SELECT ACTIVIDAD FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "")
             Case 1
                 TAB_FICHAS.TabPages.Remove(TP_EXPLORACION)
                 TAB_FICHAS.TabPages.Remove(TP_MEDIDAS)
@@ -519,7 +518,7 @@ Public Class FRM_CLIENTES_DETALLE
             Exit Sub
         End If
 
-        Dim int_numero_empleados As Integer
+        Dim int_empleado As Integer
         Dim lng_hora_empleado As Long
         Dim STR_HORA_ACTUAL As String
         Dim int_bucle_hora_empleado As Integer
@@ -542,7 +541,7 @@ Public Class FRM_CLIENTES_DETALLE
         ' Slots are tried employee by employee: every hour of employee 1 is tried before employee
         ' 2, so the lowest-numbered employee with a free hour gets the appointment. Employees are
         ' numbered 1 to EMPLEADOS.
-        For int_numero_empleados = 1 To MOD_ACCESO_DATOS.LNG_SCALAR("SELECT EMPLEADOS FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "")
+        For int_empleado = 1 To MOD_ACCESO_DATOS.LNG_SCALAR("SELECT EMPLEADOS FROM TBL_DATOS_CONTROL WHERE ACTIVO = -1", "")
 
             ' Hours are read by ID from 1 to MAX(ID), so slots are tried in ID order, not
             ' necessarily in time order.
@@ -556,7 +555,7 @@ Public Class FRM_CLIENTES_DETALLE
                 ' 12 months gives 15 January of the next year.
                 SQL_FORM += " WHERE FECHA = " & MOD_OPERACIONES.SQL_FORMATO(DateAdd(DateInterval.Month, int_meses, Today).ToShortDateString, 1)
                 SQL_FORM += " AND HORA = " & MOD_OPERACIONES.SQL_FORMATO(STR_HORA_ACTUAL, 5)
-                SQL_FORM += " AND EMPLEADO = " & int_numero_empleados
+                SQL_FORM += " AND EMPLEADO = " & int_empleado
 
                 lng_hora_empleado = MOD_ACCESO_DATOS.LNG_SCALAR(SQL_FORM, "")
                 ' A result of 0 is taken as "no appointment for this date, hour and employee", so
@@ -567,7 +566,7 @@ Public Class FRM_CLIENTES_DETALLE
                     SQL_FORM += MOD_OPERACIONES.SQL_FORMATO(STR_HORA_ACTUAL, 5) & ","
                     ' The description is taken from CS_CLIENTES by the client ID. TIEMPO is always
                     ' stored as 15 and is not read from this screen.
-                    SQL_FORM += MOD_OPERACIONES.SQL_FORMATO("CITA DE " & MOD_ACCESO_DATOS.STR_SCALAR("SELECT NOM FROM CS_CLIENTES WHERE ID = " & LID_LOCAL, ""), 6) & ",15," & int_numero_empleados & ")"
+                    SQL_FORM += MOD_OPERACIONES.SQL_FORMATO("CITA DE " & MOD_ACCESO_DATOS.STR_SCALAR("SELECT NOM FROM CS_CLIENTES WHERE ID = " & LID_LOCAL, ""), 6) & ",15," & int_empleado & ")"
                     ' A failed insert shows no message. The loops go on to the next slot, and the
                     ' search ends silently if no slot succeeds.
                     If MOD_ACCESO_DATOS.SQL_QUERY(SQL_FORM) = True Then
