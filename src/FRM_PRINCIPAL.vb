@@ -626,7 +626,7 @@ Public Class FRM_PRINCIPAL
             If STR_REFERENCIA Is Nothing Then Exit Sub
 
             ' An unknown code clears the cell and leaves the rest of the line untouched.
-            LNG_ID = CLng(LNG_SCALAR("SELECT ID FROM TBL_REFERENCIAS WHERE UCASE(CODIGO) = " & SQL_FORMATO(STR_REFERENCIA.ToUpper, 6), ""))
+            LNG_ID = LNG_SCALAR("SELECT ID FROM TBL_REFERENCIAS WHERE UCASE(CODIGO) = " & SQL_FORMATO(STR_REFERENCIA.ToUpper, 6), "")
 
             If LNG_ID = 0 Then
 
@@ -1154,9 +1154,7 @@ Public Class FRM_PRINCIPAL
 
                 LNG_STOCK = LNG_SCALAR("SELECT STOCK FROM TBL_REFERENCIAS WHERE ID = " & LNG_ID_REFERENCIA, "")
 
-                ' The quantity goes through CDbl before CLng so a formatted value still converts
-                ' to a whole count.
-                LNG_CANTIDAD = CLng(CDbl(SQL_FORMATO(GRID_LINEAS.Item(4, I).Value.ToString, 7)))
+                LNG_CANTIDAD = SQL_FORMATO(GRID_LINEAS.Item(4, I).Value.ToString, 7)
 
                 STR_SQL = "UPDATE TBL_REFERENCIAS SET STOCK = " & LNG_STOCK - LNG_CANTIDAD & " WHERE ID = " & LNG_ID_REFERENCIA
 
