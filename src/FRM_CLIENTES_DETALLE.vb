@@ -189,14 +189,14 @@ Public Class FRM_CLIENTES_DETALLE
 
     Private Sub TXT_DNI_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_DNI.KeyPress
         ' Lets through digits, A to Z, the lowercase ranges "`" to "i" and "p" to "z", Backspace
-        ' and ")". Everything else is dropped by setting the character to ChrW(0).
+        ' and ")". Everything else is dropped by setting the character to NullChar.
         If (e.KeyChar < "0"c Or e.KeyChar > "9"c) _
             And (e.KeyChar < "A"c Or e.KeyChar > "Z"c) _
             And (e.KeyChar < "`"c Or e.KeyChar > "i"c) _
             And (e.KeyChar < "p"c Or e.KeyChar > "z"c) _
             And e.KeyChar <> ControlChars.Back _
             And e.KeyChar <> ")"c Then
-            e.KeyChar = ChrW(0)
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Public Class FRM_CLIENTES_DETALLE
     End Sub
 
     Private Sub TXT_CODIGO_POSTAL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_CODIGO_POSTAL.KeyPress
-        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ChrW(0)
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub TXT_EMAIL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_EMAIL.KeyPress
@@ -218,7 +218,7 @@ Public Class FRM_CLIENTES_DETALLE
             Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or e.KeyChar = ControlChars.Cr Then
             'pasa
         Else
-            e.KeyChar = ChrW(0)
+            e.KeyChar = ControlChars.NullChar
         End If
 
     End Sub
@@ -404,7 +404,7 @@ Public Class FRM_CLIENTES_DETALLE
     End Function
 
     Private Sub TXT_CODIGO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_CODIGO.KeyPress
-        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ChrW(0)
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub TXT_CODIGO_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXT_CODIGO.Leave

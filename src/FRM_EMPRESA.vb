@@ -112,13 +112,13 @@ Public Class FRM_EMPRESA
     'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_DNI
     '_____________________________________________________________
     Private Sub TXT_DNI_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_DNI.KeyPress
-        ' Only keys in these ranges, backspace and Chr(41) are kept; any other key is replaced.
+        ' Only keys in these ranges, backspace and ")" are kept; any other key is replaced.
         If Not (e.KeyChar >= "0" And e.KeyChar <= "9") _
          And Not (e.KeyChar >= "A" And e.KeyChar <= "Z") _
          And Not (e.KeyChar >= "`" And e.KeyChar <= "o") _
          And Not (e.KeyChar >= "p" And e.KeyChar <= "z") _
-         And Not e.KeyChar = Chr(8) _
-         And Not e.KeyChar = Chr(41) Then
+         And Not e.KeyChar = ControlChars.Back _
+         And Not e.KeyChar = ")"c Then
             e.KeyChar = ""
         End If
     End Sub
@@ -134,7 +134,7 @@ Public Class FRM_EMPRESA
     'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_CODIGO_POSTAL
     '_____________________________________________________________
     Private Sub TXT_CODIGO_POSTAL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_CODIGO_POSTAL.KeyPress
-        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
+        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
             e.KeyChar = ""
         End If
     End Sub
@@ -147,8 +147,8 @@ Public Class FRM_EMPRESA
             If Not (e.KeyChar >= "@" And e.KeyChar <= "Z") Then
                 If Not (e.KeyChar >= "a" And e.KeyChar <= "z") Then
                     If Not (e.KeyChar = "-" Or e.KeyChar = "." Or e.KeyChar = "_") Then
-                        If Not (e.KeyChar = Chr(8)) Then
-                            If Not e.KeyChar = Chr(13) Then
+                        If Not (e.KeyChar = ControlChars.Back) Then
+                            If Not e.KeyChar = ControlChars.Cr Then
                                 e.KeyChar = ""
                             End If
                         End If

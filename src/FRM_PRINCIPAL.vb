@@ -799,18 +799,18 @@ Public Class FRM_PRINCIPAL
 
         If GRID_LINEAS.CurrentCell.ColumnIndex = 4 Then
 
-            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then ' Only digits and backspace
-                ' Chr(0) swallows the key. Quantity and discount accept digits and backspace only,
+            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then ' Only digits and backspace
+                ' NullChar swallows the key. Quantity and discount accept digits and backspace only,
                 ' so neither can be negative or fractional.
-                e.KeyChar = Chr(0)
+                e.KeyChar = ControlChars.NullChar
             End If
 
         End If
 
         If GRID_LINEAS.CurrentCell.ColumnIndex = 7 Then
 
-            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then ' Only digits and backspace
-                e.KeyChar = Chr(0)
+            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then ' Only digits and backspace
+                e.KeyChar = ControlChars.NullChar
             End If
 
         End If
@@ -818,13 +818,13 @@ Public Class FRM_PRINCIPAL
         If GRID_LINEAS.CurrentCell.ColumnIndex = 5 Then
 
             ' The price may also take a comma as decimal separator and a minus sign.
-            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) And Not e.KeyChar = "," And Not e.KeyChar = "-" Then ' Only digits and backspace
-                e.KeyChar = Chr(0)
+            If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back And Not e.KeyChar = "," And Not e.KeyChar = "-" Then ' Only digits, backspace, comma and minus
+                e.KeyChar = ControlChars.NullChar
             End If
 
             ' A minus is only accepted as the first character.
             If e.KeyChar = "-" AndAlso CType(sender, TextBox).Text.Length > 0 Then ' No pone el negativo si no esta el primero
-                e.KeyChar = Chr(0)
+                e.KeyChar = ControlChars.NullChar
             End If
 
             ' A comma cannot be the first character or appear twice.
@@ -832,12 +832,12 @@ Public Class FRM_PRINCIPAL
 
                 If CType(sender, TextBox).Text.Length = 0 Then
 
-                    e.KeyChar = Chr(0)
+                    e.KeyChar = ControlChars.NullChar
 
                 End If
 
                 If InStr(CType(sender, TextBox).Text, e.KeyChar) > 0 Then 'Verifico si contiene una coma
-                    e.KeyChar = Chr(0)
+                    e.KeyChar = ControlChars.NullChar
                 End If
 
             End If

@@ -193,26 +193,26 @@ Public Class FRM_IMPAGADOS_DETALLE
 
     Private Sub TXT_IMPORTE_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_IMPORTE.KeyPress
         'PERMITE INSERTAR SOLO NÚMEROS
-        If Not IsNumeric(e.KeyChar) And e.KeyChar <> Microsoft.VisualBasic.ChrW(8) And Not (e.KeyChar = ",") Then
-            e.KeyChar = Microsoft.VisualBasic.ChrW(0)
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back And Not (e.KeyChar = ",") Then
+            e.KeyChar = ControlChars.NullChar
         End If
         'PERMITE SOLO INSERTAR UNA COMA EN CADA CANTIDAD
         If (e.KeyChar = ",") Then
             If InStr(Me.TXT_IMPORTE.Text, e.KeyChar) > 0 Then
-                e.KeyChar = Microsoft.VisualBasic.ChrW(0)
+                e.KeyChar = ControlChars.NullChar
             End If
         End If
     End Sub
 
     Private Sub TXT_PAGADO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_PAGADO.KeyPress
         'PERMITE INSERTAR SOLO NÚMEROS
-        If Not IsNumeric(e.KeyChar) And e.KeyChar <> Microsoft.VisualBasic.ChrW(8) And Not (e.KeyChar = ",") Then
-            e.KeyChar = Microsoft.VisualBasic.ChrW(0)
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back And Not (e.KeyChar = ",") Then
+            e.KeyChar = ControlChars.NullChar
         End If
         'PERMITE SOLO INSERTAR UNA COMA EN CADA CANTIDAD
         If (e.KeyChar = ",") Then
             If InStr(Me.TXT_PAGADO.Text, e.KeyChar) > 0 Then
-                e.KeyChar = Microsoft.VisualBasic.ChrW(0)
+                e.KeyChar = ControlChars.NullChar
             End If
         End If
     End Sub
