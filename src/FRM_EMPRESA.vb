@@ -96,7 +96,7 @@ Public Class FRM_EMPRESA
         Me.CMB_POBLACION.SelectedValue = CInt(LID_POBLACION)
     End Sub
     '_____________________________________________________________
-    'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_DNI
+    'ACTIVIDADES EVENTO KEYDOWN DEL CONTROL TXT_DNI
     '_____________________________________________________________
     Private Sub TXT_DNI_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TXT_DNI.KeyDown
         ' KeyDown fires before the key is added, so this looks at the text as it was before the
@@ -109,7 +109,7 @@ Public Class FRM_EMPRESA
         End If
     End Sub
     '_____________________________________________________________
-    'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_DNI
+    'ACTIVIDADES EVENTO KEYPRESS DEL CONTROL TXT_DNI
     '_____________________________________________________________
     Private Sub TXT_DNI_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_DNI.KeyPress
         ' Only keys in these ranges, backspace and ")" are kept; any other key is replaced.
@@ -131,7 +131,7 @@ Public Class FRM_EMPRESA
         End If
     End Sub
     '_____________________________________________________________
-    'ACTIVIDADES EVENTO PSE DEL CONTROL TXT_CODIGO_POSTAL
+    'ACTIVIDADES EVENTO KEYPRESS DEL CONTROL TXT_CODIGO_POSTAL
     '_____________________________________________________________
     Private Sub TXT_CODIGO_POSTAL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_CODIGO_POSTAL.KeyPress
         If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
@@ -139,7 +139,7 @@ Public Class FRM_EMPRESA
         End If
     End Sub
     '_____________________________________________________________
-    'EVENTO PSE DEL CONTROL TXT_EMAIL
+    'EVENTO KEYPRESS DEL CONTROL TXT_EMAIL
     '_____________________________________________________________
     Private Sub TXT_EMAIL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXT_EMAIL.KeyPress
         ' Accepted keys are digits, "@" and A–Z, a–z, "-", ".", "_", backspace and Enter.

@@ -27,9 +27,9 @@ Public Class FRM_REFERENCIAS_DETALLE
         CARGAR_COMBOS()
         LIMPIAR()
         Select Case sACCION
-            Case 1  'syACCION = 1        MODIFICAR
+            Case 1  'MODIFICAR
                 CARGAR(LID_LOCAL)
-            Case 2  'syACCION = 2        añADIR
+            Case 2  'AÑADIR
                 TXT_CODIGO.Focus()
         End Select
         Me.ShowDialog()
@@ -132,7 +132,7 @@ Public Class FRM_REFERENCIAS_DETALLE
     Private Sub GUARDAR()
         Dim BOOL_CAMBIO As Boolean = False
         Select Case INT_ACCION
-            Case 2          '"AÑADIR
+            Case 2          'AÑADIR
                 SQL_FORM = "INSERT INTO TBL_REFERENCIAS (CODIGO, DESCRIPCION, DESCRIPCION_CORTA, PRINCIPAL, IVA, MARCA, PVC, PVP, STOCK, ELIMINADO)"
                 SQL_FORM = SQL_FORM & " VALUES ("
                 SQL_FORM = SQL_FORM & SQL_FORMATO(TXT_CODIGO.Text, 6) & ","
@@ -144,7 +144,7 @@ Public Class FRM_REFERENCIAS_DETALLE
                 SQL_FORM = SQL_FORM & SQL_FORMATO(TXT_PRECIO_COMPRA.Text, 2) & ","
                 SQL_FORM = SQL_FORM & SQL_FORMATO(TXT_PRECIO_VENTA.Text, 2) & ","
                 SQL_FORM = SQL_FORM & SQL_FORMATO(TXT_STOCK.Text, 7) & ",0)"
-            Case 1          '"MODIFICAR
+            Case 1          'MODIFICAR
                 ' Read the stored description before the UPDATE below runs, because afterwards it
                 ' always equals the new text. If it differs, the invoice and quote lines are
                 ' unlinked from this reference instead of receiving the new code.
