@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 Public Class FRM_DBASE
 
-    Private Sub FRM_BASE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRM_DBASE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         TXT_BASE_DATOS.Text = GetSetting("ERP_STARTER", "GENERAL", "DBASE", "")
         TXT_INFORMES.Text = GetSetting("ERP_STARTER", "GENERAL", "REPORTS", "")
