@@ -741,14 +741,14 @@ Public Class FRM_PRINCIPAL
 
             ' The handler is removed before it is added so it is attached only once to the reused
             ' combo control.
-            RemoveHandler Combo.SelectedIndexChanged, AddressOf VALIDAR_SelectedValueChanged
+            RemoveHandler Combo.SelectedIndexChanged, AddressOf VALIDAR_SelectedIndexChanged
 
-            AddHandler Combo.SelectedIndexChanged, AddressOf VALIDAR_SelectedValueChanged
+            AddHandler Combo.SelectedIndexChanged, AddressOf VALIDAR_SelectedIndexChanged
 
         End If
 
     End Sub
-    Private Sub VALIDAR_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub VALIDAR_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim COMBO As ComboBox
         Dim STR_REFERENCIA As String
@@ -792,7 +792,7 @@ Public Class FRM_PRINCIPAL
 
         ' The handler detaches itself so one selection is handled once. It is attached again the
         ' next time the combo is shown.
-        RemoveHandler COMBO.SelectedIndexChanged, AddressOf VALIDAR_SelectedValueChanged
+        RemoveHandler COMBO.SelectedIndexChanged, AddressOf VALIDAR_SelectedIndexChanged
 
     End Sub
     Private Sub VALIDAR_KEYPRESS(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
