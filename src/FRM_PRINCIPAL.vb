@@ -848,7 +848,9 @@ Public Class FRM_PRINCIPAL
 
     Private Sub GRID_LINEAS_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles GRID_LINEAS.RowsAdded
 
-        If GRID_LINEAS.CurrentRow Is Nothing Then Exit Sub
+        ' The grid's empty new line is no line yet: a button's line is added while it is the current
+        ' row, and defaults left there would keep a code typed into it later from its own price and VAT.
+        If GRID_LINEAS.CurrentRow Is Nothing OrElse GRID_LINEAS.CurrentRow.IsNewRow Then Exit Sub
 
         Dim STR_IVA As String
 

@@ -103,13 +103,15 @@ Public Class TPV_TESTS
         ESCRIBIR(0, "dto", "10")
         Assert.Equal("24,20 €|2,42 €|18,00 €|3,78 €|21,78 €", TOTALES())
 
-        ' A code typed in a new line fills it, whatever the case of either; an unknown one is cleared.
-        ESCRIBIR(1, "Referencia", "TINTE")
-        Assert.Equal("2|TINTE|TINTE COMPLETO|1|25,00 €|21|0|1", LINEA(1))
-        Assert.Equal("46,78 €", F.TXT_TOTAL.Text)
-        Assert.True(SQL_QUERY("INSERT INTO TBL_REFERENCIAS (CODIGO, DESCRIPCION, PRINCIPAL, IVA, PVP) VALUES ('MASC', 'MASCARILLA', 0, 1, 9)"))
-        ESCRIBIR(2, "Referencia", "masc")
-        Assert.Equal("6|masc|MASCARILLA|1|9,00 €|21|0|1", LINEA(2))
+        ' A code typed in a new line fills it, whatever the case of either, with its own price and VAT
+        ' after a button's line; an unknown one is cleared. MASC is not in the cell's list, so typing it
+        ' is not taken for a pick.
+        Assert.True(SQL_QUERY("INSERT INTO TBL_REFERENCIAS (CODIGO, DESCRIPCION, PRINCIPAL, IVA, PVP) VALUES ('MASC', 'MASCARILLA', 0, 2, 9)"))
+        ESCRIBIR(1, "Referencia", "masc")
+        Assert.Equal("6|masc|MASCARILLA|1|9,00 €|10|0|1", LINEA(1))
+        Assert.Equal("30,78 €", F.TXT_TOTAL.Text)
+        ESCRIBIR(2, "Referencia", "TINTE")
+        Assert.Equal("2|TINTE|TINTE COMPLETO|1|25,00 €|21|0|1", LINEA(2))
         ESCRIBIR(2, "Referencia", "NADA")
         Assert.Equal("", F.GRID_LINEAS.Item("Referencia", 2).Value)
 
